@@ -1,0 +1,3 @@
+Public Class frmGetFromCombo
+
+End Class
