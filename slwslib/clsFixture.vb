@@ -20,7 +20,10 @@ Public Class clsFixture
     ''' Held in memory only. The file keeps ImageFile.
     ''' </summary>
     <XmlIgnore()> Public Property Image As System.Drawing.Image
-    Public Property Parameter As New List(Of clsParameter)
+    ''' <summary>
+    ''' A BindingList, so a control bound to it follows every add, remove and swap.
+    ''' </summary>
+    Public Property Parameter As New BindingList(Of clsParameter)
     Public Property Presets As New List(Of clsPreset)
     Public Property GUID As String = System.Guid.NewGuid.ToString
     Public Property LibGUID As String = System.Guid.NewGuid.ToString
@@ -30,7 +33,7 @@ Public Class clsFixture
     ''' </summary>
     Public Function Clone() As Object Implements ICloneable.Clone
         Dim F As clsFixture = CType(MemberwiseClone(), clsFixture)
-        F.Parameter = Parameter.ConvertAll(Function(P) P.Copy())
+        F.Parameter = New BindingList(Of clsParameter)(Parameter.Select(Function(P) P.Copy()).ToList())
         F.Presets = Presets.ConvertAll(Function(P) P.Copy())
         Return F
     End Function

@@ -141,7 +141,7 @@ Public Class frmMain
             ' Image.FromFile keeps the file open for as long as the image lives.
             If A.Exists Then AktFixture.Image = Drawing.Image.FromFile(A.FullName)
         End If
-        If Not AktFixture.Image Is Nothing Then pImage.BackgroundImage = AktFixture.Image
+        pImage.BackgroundImage = AktFixture.Image
     End Sub
 #End Region
 
@@ -354,9 +354,10 @@ Public Class frmMain
         AktManufacturer = Nothing
         AktParameter = Nothing
         AktFixture = New clsFixture
-        ChangeData = False
         LastFileName = ""
         ShowAll()
+        ' Cleared after ShowAll, as in the open handler, because filling the controls sets it.
+        ChangeData = False
         MenuStrip1.Focus()
     End Sub
 
