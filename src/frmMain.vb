@@ -21,7 +21,7 @@ Public Class frmMain
 #Region "Allgemeines"
     Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Closing stops only when the user picks Cancel in the save prompt.
-        If Not CheckChangeData() Then e.Cancel = True
+        e.Cancel = Not CheckChangeData()
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
