@@ -4,17 +4,6 @@ Imports slwslib
 Public Class Jobs
     Private ReadOnly Library As String = NewLibrary("Acme", "Generic")
 
-    Friend Shared Function Sample() As clsFixture
-        Dim X As New clsFixture With {.Name = "Spot", .Revision = "2", .Manufacturer = "Acme", .ImageFile = "spot.png", .MaxPan = 540, .MaxTilt = 270,
-            .MinBeam = 12.5, .MaxBeam = 40, .ShowPanTilt = True, .ShowDimmer = True, .ShowRGB = True, .ShowShutter = True}
-        X.Parameter.Add(New clsParameter With {.Channel = 1, .Name = "PAN", .ShortName = "PAN", .Funktion = SystemFunktionen.Pan, .Min = 1, .Home = 128,
-            .Max = 254, .BlackoutValue = 3, .FlashValue = 4, .BlackoutEnabled = True, .FlashEnabled = True, .HTP = True, .Snap = True})
-        X.Parameter.Add(New clsParameter With {.Channel = 2, .Name = "DIMMER", .ShortName = "DIMME", .Funktion = SystemFunktionen.Dimmer})
-        X.Presets.Add(New clsPreset With {.KeyName = "MITTE", .ParameterGUID = "PAN", .Min = 120, .Send = 128, .Max = 136})
-        X.Presets.Add(New clsPreset With {.KeyName = "VOLL", .ParameterGUID = "DIMMER", .Send = 255, .Max = 255})
-        Return X
-    End Function
-
     ''' <summary>Every public field, and those of each parameter and preset, are equal.</summary>
     Private Shared Sub AssertSameFields(ByVal A As Object, ByVal B As Object)
         For Each P As PropertyInfo In A.GetType().GetProperties()

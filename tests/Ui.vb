@@ -19,6 +19,18 @@ Module Ui
         Return L
     End Function
 
+    ''' <summary>A fixture with every field set, two parameters and a preset for each.</summary>
+    Function Sample() As clsFixture
+        Dim X As New clsFixture With {.Name = "Spot", .Revision = "2", .Manufacturer = "Acme", .ImageFile = "spot.png", .MaxPan = 540, .MaxTilt = 270,
+            .MinBeam = 12.5, .MaxBeam = 40, .ShowPanTilt = True, .ShowDimmer = True, .ShowRGB = True, .ShowShutter = True}
+        X.Parameter.Add(New clsParameter With {.Channel = 1, .Name = "PAN", .ShortName = "PAN", .Funktion = SystemFunktionen.Pan, .Min = 1, .Home = 128,
+            .Max = 254, .BlackoutValue = 3, .FlashValue = 4, .BlackoutEnabled = True, .FlashEnabled = True, .HTP = True, .Snap = True})
+        X.Parameter.Add(New clsParameter With {.Channel = 2, .Name = "DIMMER", .ShortName = "DIMME", .Funktion = SystemFunktionen.Dimmer})
+        X.Presets.Add(New clsPreset With {.KeyName = "MITTE", .ParameterGUID = "PAN", .Min = 120, .Send = 128, .Max = 136})
+        X.Presets.Add(New clsPreset With {.KeyName = "VOLL", .ParameterGUID = "DIMMER", .Send = 255, .Max = 255})
+        Return X
+    End Function
+
     ''' <summary>Sets LibraryPath, then creates and shows the main form, which runs frmMain_Load.</summary>
     Function Start(ByVal Library As String) As frmMain
         Dim S = CType(GetType(frmMain).Assembly.GetType("wsFixtureEditor.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
