@@ -88,6 +88,9 @@ Public Class Jobs
             Row.Cells(1).Selected = True
             Answer(Sub() Handle(F, "bDelPar_Click"), "Yes")
             Assert.Equal({"PAN"}, Fixture(F).Parameter.Select(Function(X) X.Name))
+            ' The presets tab follows the shorter list.
+            CType(Member(F, "cmbGetPar"), ComboBox).SelectedIndex = 0
+            Assert.Same(Fixture(F).Parameter(0), Member(F, "AktParameter"))
         End Using
     End Sub
 
@@ -162,10 +165,13 @@ Public Class Jobs
 
     <Fact()> Public Sub J9_NewFixtureAfterDiscardingChanges()
         Using F As frmMain = Start(Library)
-            Display(F, Sample())
+            Dim X As clsFixture = Sample()
+            X.Image = New Drawing.Bitmap(2, 2)
+            Display(F, X)
             CType(Member(F, "chkShowPT"), CheckBox).Checked = False
             Answer(Sub() Handle(F, "ToolStripButton1_Click"), "No")
             Assert.Equal("", Fixture(F).Name)
+            Assert.Null(CType(Member(F, "pImage"), PictureBox).BackgroundImage)
             Assert.Empty(Fixture(F).Parameter)
             Assert.Equal("", CType(Member(F, "txtName"), TextBox).Text)
             ' The empty fixture counts as unchanged: a second New asks nothing.
