@@ -138,8 +138,15 @@ Public Class frmMain
             ' ImageFile holds only a file name and is resolved against the library root. A picture
             ' stored elsewhere is found again only if it lies there.
             Dim A As New FileInfo(Path.Combine(My.Settings.LibraryPath, AktFixture.ImageFile))
-            ' Image.FromFile keeps the file open for as long as the image lives.
-            If A.Exists Then AktFixture.Image = Drawing.Image.FromFile(A.FullName)
+            ' Image.FromFile keeps the file open for as long as the image lives, so a copy is kept
+            ' and the file closed at once. The previous picture is released.
+            If A.Exists Then
+                Dim Old As Drawing.Image = AktFixture.Image
+                Using I As Drawing.Image = Drawing.Image.FromFile(A.FullName)
+                    AktFixture.Image = New Drawing.Bitmap(I)
+                End Using
+                If Old IsNot Nothing Then Old.Dispose()
+            End If
         End If
         pImage.BackgroundImage = AktFixture.Image
     End Sub
@@ -827,9 +834,9 @@ Public Class frmMain
             ' MsgBox returns a MsgBoxResult. Yes, No and Cancel have the same numeric values in
             ' MsgBoxResult and DialogResult, which makes these comparisons work.
             Dim S As DialogResult = MsgBox("Veränderungen am aktuellen Gerät speichern?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question)
-            ' True lets the caller go on after saving or discarding. False, returned only on
-            ' Cancel, makes the caller abort.
-            If S = DialogResult.Yes Then SaveFixture() : Return True
+            ' True lets the caller go on after saving or discarding. False, returned on Cancel or
+            ' when the save itself is cancelled, makes the caller abort.
+            If S = DialogResult.Yes Then SaveFixture() : Return Not ChangeData
             If S = DialogResult.No Then Return True
             Return False
         Else
@@ -891,6 +898,8 @@ Public Class frmMain
         Dim F As New FileInfo(S.FileName)
         Dim P As Drawing.Image = Drawing.Image.FromFile(F.FullName)
 
+        ' The previous picture is released before it is replaced.
+        If AktFixture.Image IsNot Nothing Then AktFixture.Image.Dispose()
         AktFixture.Image = P
         ' Only the name is kept. See ShowDefaults for how it is found again.
         AktFixture.ImageFile = F.Name

@@ -206,6 +206,9 @@ Public Class Jobs
         SetMember(F, "ChangeData", True)
         Answer(Sub() Handle(F, "BeendenToolStripMenuItem_Click"), "Cancel")
         Assert.True(F.Visible)
+        ' Cancelling the save dialog after Yes stays too, and keeps the changes.
+        Answer(Sub() Handle(F, "BeendenToolStripMenuItem_Click"), "Yes", "Cancel")
+        Assert.True(F.Visible)
         Answer(Sub() Handle(F, "BeendenToolStripMenuItem_Click"), "Yes", File)
         Assert.False(F.Visible)
         Assert.True(IO.File.Exists(File))
