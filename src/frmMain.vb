@@ -197,10 +197,8 @@ Public Class frmMain
     End Sub
 
     Private Sub cmbGetPar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbGetPar.SelectedIndexChanged
-        Dim Par As clsParameter
         If Not cmbGetPar.Tag Is Nothing Then Return
-        Par = CType(cmbGetPar.SelectedItem, clsParameter)
-        AktParameter = Par
+        AktParameter = CType(cmbGetPar.SelectedItem, clsParameter)
         ShowPresets()
     End Sub
 
@@ -424,9 +422,8 @@ Public Class frmMain
     Private Sub dgv1_ChangeShort()
         Dim A As String = InputBox("Geben Sie eine Kurzbezeichnung des Parameters ein (max 5 Buchstaben)")
         If A = "" Then Return
-        Dim S As String = A
         ' Only the first five characters are kept, for example "SHUTTER" becomes "SHUTT".
-        S = Strings.Left(A, 5)
+        Dim S As String = Strings.Left(A, 5)
         For I As Integer = dgv1.SelectedCells.Count - 1 To 0 Step -1
             Dim C As DataGridViewCell = dgv1.SelectedCells(I)
             Dim RI As Integer = C.RowIndex
