@@ -105,11 +105,10 @@ Public Class frmMain
         cmbManuf.DisplayMember = "Name"
         cmbManuf.SelectedItem = Nothing
         cmbManuf.Tag = Nothing
-        Dim D As DirectoryInfo
         ' Tag is already cleared here, so a match raises the handler. That sets
         ' AktFixture.Manufacturer and marks the data as changed.
         For I As Integer = 0 To cmbManuf.Items.Count - 1
-            D = CType(cmbManuf.Items(I), DirectoryInfo)
+            Dim D As DirectoryInfo = CType(cmbManuf.Items(I), DirectoryInfo)
             If Not AktManufacturer Is Nothing Then
                 If D.Name = AktManufacturer.Name Then cmbManuf.SelectedIndex = I
             End If
@@ -127,9 +126,8 @@ Public Class frmMain
         chkShowDim.Checked = AktFixture.ShowDimmer
         chkShowRGB.Checked = AktFixture.ShowRGB
         chkShowShut.Checked = AktFixture.ShowShutter
-        Dim F As DirectoryInfo
         For I As Integer = 0 To cmbManuf.Items.Count - 1
-            F = CType(cmbManuf.Items(I), DirectoryInfo)
+            Dim F As DirectoryInfo = CType(cmbManuf.Items(I), DirectoryInfo)
             ' Manufacturer names match case-insensitively. If no folder matches, the previous
             ' selection stays.
             If (F.Name.ToUpper = AktFixture.Manufacturer.ToUpper) Then cmbManuf.SelectedIndex = I
